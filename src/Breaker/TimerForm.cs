@@ -171,8 +171,9 @@ namespace Breaker
         /// </summary>
         public void Reload()
         {
-            // Once the last loop is reached, the time is cleared and MainTimer is left stopped.
-            if (CurrentLoop == Loops)
+            // After the last phase (the last loop's break, or its work when SkipLast is set), the
+            // time is cleared and MainTimer is left stopped.
+            if (CurrentLoop == Loops && (Work == false || SkipLast == true))
             {
                 //configuration finished
                 h = m = s = 0;
