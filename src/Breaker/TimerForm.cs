@@ -274,11 +274,16 @@ namespace Breaker
                         // restarts the timer only when more phases remain.
                         MainTimer.Stop();
                         newform.ShowDialog();
+                        newform.Dispose();
                         Reload();
                     }
                 }
             }
-            RefreshTime();
+            // Once the last phase has ended, MainTimer stays stopped and TimerOff's text stays.
+            if (MainTimer.Enabled)
+            {
+                RefreshTime();
+            }
         }
 
         private void link_TimerControl_LinkClicked(object sender, LinkLabelLinkClickedEventArgs e)
