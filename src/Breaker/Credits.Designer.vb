@@ -25,7 +25,7 @@ Partial Class Credits
     Private Sub InitializeComponent()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Credits))
         Me.Panel2 = New System.Windows.Forms.Panel()
-        Me.timerOnOffButton = New System.Windows.Forms.Button()
+        Me.closeButton = New System.Windows.Forms.Button()
         Me.Panel3 = New System.Windows.Forms.Panel()
         Me.LinkLabel1 = New System.Windows.Forms.LinkLabel()
         Me.Label4 = New System.Windows.Forms.Label()
@@ -41,23 +41,23 @@ Partial Class Credits
         '
         'Panel2
         '
-        Me.Panel2.Controls.Add(Me.timerOnOffButton)
+        Me.Panel2.Controls.Add(Me.closeButton)
         Me.Panel2.Dock = System.Windows.Forms.DockStyle.Bottom
         Me.Panel2.Location = New System.Drawing.Point(0, 204)
         Me.Panel2.Name = "Panel2"
         Me.Panel2.Size = New System.Drawing.Size(483, 50)
         Me.Panel2.TabIndex = 1
         '
-        'timerOnOffButton
+        'closeButton
         '
-        Me.timerOnOffButton.Image = Global.My.Resources.Resources.Cancel_16x16
-        Me.timerOnOffButton.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.timerOnOffButton.Location = New System.Drawing.Point(369, 13)
-        Me.timerOnOffButton.Name = "timerOnOffButton"
-        Me.timerOnOffButton.Size = New System.Drawing.Size(102, 25)
-        Me.timerOnOffButton.TabIndex = 1
-        Me.timerOnOffButton.Text = "Close"
-        Me.timerOnOffButton.UseVisualStyleBackColor = True
+        Me.closeButton.Image = Global.My.Resources.Resources.Cancel_16x16
+        Me.closeButton.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.closeButton.Location = New System.Drawing.Point(369, 13)
+        Me.closeButton.Name = "closeButton"
+        Me.closeButton.Size = New System.Drawing.Size(102, 25)
+        Me.closeButton.TabIndex = 1
+        Me.closeButton.Text = "Close"
+        Me.closeButton.UseVisualStyleBackColor = True
         '
         'Panel3
         '
@@ -174,6 +174,6 @@ Partial Class Credits
     Friend WithEvents Label3 As System.Windows.Forms.Label
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents Label1 As System.Windows.Forms.Label
-    Friend WithEvents timerOnOffButton As System.Windows.Forms.Button
+    Friend WithEvents closeButton As System.Windows.Forms.Button
 End Class
 End Namespace

@@ -1,7 +1,7 @@
 Namespace Breaker
 Public Class Credits
 
-    Private Sub timerOnOffButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles timerOnOffButton.Click
+    Private Sub closeButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles closeButton.Click
         ' Closing this box leaves the app running.
         Me.Close()
     End Sub

@@ -10,9 +10,9 @@ Public Class CreditsTests
         Assert.That(credits.Label2.Text, [Is].EqualTo("Version: 1.0.0"))
         Assert.That(credits.PictureBox1.Image, [Is].Not.Null)
         Assert.That(credits.Panel1.BackgroundImage, [Is].Not.Null)
-        Assert.That(credits.timerOnOffButton.Image, [Is].Not.Null)
+        Assert.That(credits.closeButton.Image, [Is].Not.Null)
 
-        credits.timerOnOffButton.PerformClick()
+        credits.closeButton.PerformClick()
         Application.DoEvents()
         Assert.That(credits.IsDisposed, [Is].True)
     End Sub
