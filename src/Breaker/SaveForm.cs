@@ -100,7 +100,7 @@ namespace Breaker
             button_Save.TabIndex = 0;
             button_Save.Text = "OK";
             button_Save.UseVisualStyleBackColor = true;
-            button_Save.Click += new System.EventHandler(this.button_Exit_Click);
+            button_Save.Click += new System.EventHandler(this.button_Save_Click);
             // 
             // SaveForm
             // 
@@ -126,7 +126,7 @@ namespace Breaker
         }
         #endregion
 
-        private void button_Exit_Click(object sender, EventArgs e)
+        private void button_Save_Click(object sender, EventArgs e)
         {
             // These characters are invalid in Windows file names, and a match keeps the dialog
             // open. An empty name contains none of them and is accepted.
