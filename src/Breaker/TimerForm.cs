@@ -73,7 +73,7 @@ namespace Breaker
             }
         }
 
-        private static void setPosition(MessageForm x)
+        private static void setPosition(MessageForm messageForm)
         {
             // Uses the primary screen's full bounds. An unrecognised Position value leaves the
             // form where it is.
@@ -81,20 +81,20 @@ namespace Breaker
             switch (Properties.Settings.Default.Position)
             {
                 case "Bottom":
-                    x.Left = resolution.Width - x.Width - 5;            //X
-                    x.Top = resolution.Height - 45 - x.Height;          //Y
+                    messageForm.Left = resolution.Width - messageForm.Width - 5;            //X
+                    messageForm.Top = resolution.Height - 45 - messageForm.Height;          //Y
                     break;
                 case "Top":
-                    x.Left = resolution.Width - x.Width - 5;            //X
-                    x.Top = 45;                         //Y
+                    messageForm.Left = resolution.Width - messageForm.Width - 5;            //X
+                    messageForm.Top = 45;                         //Y
                     break;
                 case "Left":
-                    x.Left = 65;                  //X
-                    x.Top = resolution.Height - x.Height - 5;           //Y
+                    messageForm.Left = 65;                  //X
+                    messageForm.Top = resolution.Height - messageForm.Height - 5;           //Y
                     break;
                 case "Right":
-                    x.Left = resolution.Width - x.Width - 65; //X
-                    x.Top = resolution.Height - x.Height - 5;           //Y
+                    messageForm.Left = resolution.Width - messageForm.Width - 65; //X
+                    messageForm.Top = resolution.Height - messageForm.Height - 5;           //Y
                     break;
             }
         }
@@ -102,10 +102,10 @@ namespace Breaker
 
         #region Public Methods
 
-        public TimerForm(NotifyIcon x)
+        public TimerForm(NotifyIcon trayIcon)
         {
             InitializeComponent();
-            SysTray = x;
+            SysTray = trayIcon;
             culture = CultureInfo.CreateSpecificCulture(Properties.Settings.Default.Language);
             rm = new ResourceManager("Breaker.LngRes", typeof(Main).Assembly);
             // Replaces the designer's default text with the string for the configured language.
@@ -153,7 +153,7 @@ namespace Breaker
         }
 
         /// <summary>
-        /// Turns of timer.
+        /// Turns off timer.
         /// </summary>
         public void TimerOff()
         {
